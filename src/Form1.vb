@@ -1018,11 +1018,9 @@ Public Class Form1
         PrintLine(1, "shinglegutter = " & ShingleGutter & "; ")
 
         PrintLine(1, "//")
-        ' Assigning a Decimal quotient to an Integer rounds to nearest, with ties to even, rather
-        ' than truncating. An 80 mm panel with 6 mm shingles gives 13.33, so 13 and ShingleHalf =
-        ' (80 - 78) / 2 = 1. With 6.2 mm shingles, 12.90 gives 13 and ShingleHalf is -0.3. A
-        ' ShingleWidth of zero throws here.
-        shinglecount = HouseWidth / ShingleWidth
+        ' Only whole shingles count, as in GenBoardBatten. An 80 mm panel with 6 mm shingles gives
+        ' 13.33, so 13 and ShingleHalf = (80 - 78) / 2 = 1. A ShingleWidth of zero throws here.
+        shinglecount = Int(HouseWidth / ShingleWidth)
 
         ShingleHalf = (HouseWidth - shinglecount * ShingleWidth) / 2
         ' Start one shingle plus one gutter to the left, so the first step of the inner loop puts
