@@ -2,7 +2,11 @@
 Public Class FormTests
     Implements IDisposable
 
-    Private ReadOnly form As Roofing.Form1 = Show()
+    Private ReadOnly form As New Roofing.Form1()
+
+    Public Sub New()
+        form.Show()
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Dispose()

@@ -1,14 +1,8 @@
 ''' <summary>
-''' Drives a real Form1 as a user would: fills its boxes, presses its buttons, and answers the
+''' Drives a shown Form1 as a user would: finds its controls, presses its buttons, and answers the
 ''' program's own dialogs from a timer that ticks inside their modal loops.
 ''' </summary>
 Public Module Ui
-    Public Function Show() As Roofing.Form1
-        Dim form As New Roofing.Form1()
-        form.Show()
-        Return form
-    End Function
-
     Public Function Find(form As Form, name As String) As Control
         Return form.Controls.Find(name, True)(0)
     End Function
