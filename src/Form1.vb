@@ -496,7 +496,7 @@ Public Class Form1
                 PrintLine(1, "RadioButton6" & "|" & "TRUE")
             End If
             If RadioButton11.Checked = True Then
-                PrintLine(1, "RadioButton11" & "TRUE")
+                PrintLine(1, "RadioButton11" & "|" & "TRUE")
             End If
 
             For Each MyComboBox In Me.Controls.OfType(Of ComboBox)()
@@ -786,6 +786,25 @@ Public Class Form1
             RoofStyle = "Tile"
         End If
 
+        ' The generators step by these widths and offsets until they pass the panel and divide by
+        ' the widths, so a value of zero or less would never end their loops or would throw.
+        If MyError = False And RoofStyle = "Board/Batten" And SectionWidth <= 0 Then
+            MsgBox("Section Width Must Be Greater Than Zero")
+            MyError = True
+            TextBox4.Focus()
+        End If
+        If MyError = False And (RoofStyle = "SemiCircle" Or RoofStyle = "Diamond") Then
+            If VerticalOffset <= 0 Then
+                MsgBox("Vertical Offset Must Be Greater Than Zero")
+                MyError = True
+                TextBox10.Focus()
+            End If
+            If ShingleWidth <= 0 Or ShingleWidth + ShingleGutter <= 0 Then
+                MsgBox("Shingle Width And Shingle Width Plus Gutter Must Be Greater Than Zero")
+                MyError = True
+                TextBox1.Focus()
+            End If
+        End If
 
         If MyError = False Then
 

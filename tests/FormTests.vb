@@ -84,6 +84,11 @@ Public Class FormTests
         Assert.Equal(2, lines.Where(Function(l) l = "{cube([8,14, 5]);}").Count())
         Assert.Contains("rotate([-26.57,0,0])", lines)
         Assert.Contains("cube([20.01, 5, 5]);", lines)
+        ' A row step of zero would never pass the panel, so nothing is written.
+        Fill("TextBox10", "0")
+        Dim file = TempFile(".SCAD")
+        Assert.Equal({"Vertical Offset Must Be Greater Than Zero"}, Press(form, "Button1", file))
+        Assert.False(IO.File.Exists(file))
     End Sub
 
     <Fact>
@@ -141,6 +146,10 @@ Public Class FormTests
         Assert.Contains("ComboBox1|Peaked - 18.43° - 4:12", lines)
         Assert.DoesNotContain(lines, Function(l) l.StartsWith("Notes"))
         Assert.Equal("Parameters Saved To " & file, Find(form, "Notes").Text)
+        ' Tile is disabled, but a loaded CFG can choose it, and it is saved so that it loads back.
+        CType(Find(form, "RadioButton11"), RadioButton).Checked = True
+        Press(form, "Button3", file)
+        Assert.Contains("RadioButton11|TRUE", IO.File.ReadAllLines(file))
     End Sub
 
     <Fact>
