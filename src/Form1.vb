@@ -526,11 +526,8 @@ Public Class Form1
         Dim ThisLine As String = ""
         Dim iname As String = ""
         Dim ivalue As String = ""
-        Dim itype As String
-        Dim delimit As String = "|"
         Dim wrkstr As String = ""
         Dim mypos As Integer
-        Dim found As Boolean = False
         OpenFileDialog1.FileName = "*.CFG"
         OpenFileDialog1.ShowDialog()
         OFID = OpenFileDialog1.FileName
@@ -554,7 +551,6 @@ Public Class Form1
                 ' Controls are matched by exact name, so a CFG file restores only boxes whose
                 ' names still exist on the form.
                 If Mid(iname, 1, 7) = "TextBox" Then
-                    itype = "TextBox"
                     Dim mytextbox As TextBox
                     For Each mytextbox In Me.Controls.OfType(Of TextBox)()
                         wrkstr = mytextbox.Name
@@ -564,7 +560,6 @@ Public Class Form1
                     Next
                 End If
                 If Mid(iname, 1, 8) = "CheckBox" Then
-                    itype = "Checkbox"
                     Dim myCheckbox As CheckBox
                     For Each myCheckbox In Me.Controls.OfType(Of CheckBox)()
                         wrkstr = myCheckbox.Name
@@ -620,7 +615,6 @@ Public Class Form1
                 ' The text is assigned directly, so a restored pitch need not be a list item.
                 ' Generation parses it by prefix.
                 If Mid(iname, 1, 8) = "ComboBox" Then
-                    itype = "ComboBox"
                     Dim myComboBox As ComboBox
                     For Each myComboBox In Me.Controls.OfType(Of ComboBox)()
                         wrkstr = myComboBox.Name
@@ -639,7 +633,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim ubrick, usubstrate, CurrentY As Decimal
+        Dim CurrentY As Decimal
         Dim MyError As Boolean = False
         ' Every field is parsed whether visible or not, and all failures are reported; focus ends
         ' on the last failing box. Generation runs only when every field holds a number, whatever
@@ -918,11 +912,6 @@ Public Class Form1
     ''' the caller.
     ''' </summary>
     Public Sub GenBoardBatten()
-        Dim Boards As Decimal
-        Dim StartPosition As Decimal
-        Dim Offset As Decimal
-        Dim LineNo As Integer
-        Dim CurrentPosition As Decimal
         Dim BattenWidth As Decimal
         Dim BoardStart As Decimal
         PrintLine(1, "substratethickness = " & SubstrateThickness & ";")
@@ -1028,9 +1017,7 @@ Public Class Form1
         Dim roffset As Decimal
         Dim roffset2 As Decimal
         Dim shinglecount As Integer
-        Dim i As Integer
         Dim ShingleHalf As Decimal
-        Dim ShingleCount2 As Decimal
         PrintLine(1, "panelwidth = " & HouseWidth & ";")
         PrintLine(1, "panellength = " & HouseLength & ";")
         PrintLine(1, "substratethickness = " & SubstrateThickness & ";")
